@@ -39,6 +39,10 @@ Partial Public Class Form1
         Me.Da = Val(txtA.Text)
         Dk = Val(txtK.Text)
         Dn = Val(txtN.Text)
+        If Dn = 0 Then
+            MsgBox("N = 0")
+            Exit Sub
+        End If
 
 
         'Ｋの２進数を求める

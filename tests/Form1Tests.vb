@@ -36,11 +36,13 @@ Public Class Form1Tests
         Assert.Equal(expected, Compute(n, a, k))
     End Sub
 
+    ' Input over 14 characters, or N empty (taken as 0).
     <Theory>
     <InlineData("123456789012345", "2", "10", "N Over")>
     <InlineData("1000", "123456789012345", "10", "A Over")>
     <InlineData("1000", "2", "123456789012345", "K Over")>
-    Public Sub InputOverFourteenCharactersShowsItsMessage(n As String, a As String, k As String, expected As String)
+    <InlineData("", "2", "10", "N = 0")>
+    Public Sub RejectedInputShowsItsMessage(n As String, a As String, k As String, expected As String)
         Dim message As String = Nothing
         Assert.Equal("", Compute(n, a, k, message))
         Assert.Equal(expected, message)
