@@ -63,6 +63,9 @@ Partial Public Class Form1
         Da2 = Me.Da Mod Dn
         If Da2 = 0 Then
             Dmod = 0
+            If Dk = 0 Then
+                Dmod = 1 Mod Dn
+            End If
             txtMod.Text = Str(Dmod)
             Exit Sub
         End If
