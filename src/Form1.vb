@@ -15,7 +15,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmdJikou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdJikou.Click
-        Dim Da As Decimal                   'Ａ
+        Dim Dsquare As Decimal              'Ａ^(2^j) Mod N
         Dim Da2 As Decimal                  'Ａ
         Dim Dmod As Decimal                 '剰余
 
@@ -77,11 +77,10 @@ Partial Public Class Form1
         End If
 
         For j As Short = 1 To m Step 1
-            ' Writes the local Da, not Me.Da; after step j it holds A^(2^j) mod N.
-            Da = Da2 * Da2 Mod Dn 'ＮＯＴ （Ａ＊Ａ）
+            Dsquare = Da2 * Da2 Mod Dn 'ＮＯＴ （Ａ＊Ａ）
             ' Once a square is 0 mod N all later squares are too, so any remaining set bit of K
             ' gives 0.
-            If Da = 0 Then                  'オーバーフローとは実は、答えが０に近いのでＬｏｎｇより小さいため
+            If Dsquare = 0 Then             'オーバーフローとは実は、答えが０に近いのでＬｏｎｇより小さいため
                 For i = j To m
                     If K(i) = 1 Then
                         Dmod = 0
@@ -90,9 +89,9 @@ Partial Public Class Form1
                 Exit For
             End If
             If K(j) = 1 Then
-                Dmod = Dmod * Da Mod Dn
+                Dmod = Dmod * Dsquare Mod Dn
             End If
-            Da2 = Da
+            Da2 = Dsquare
         Next j
 
         txtMod.Text = Str(Dmod)
